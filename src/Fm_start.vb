@@ -115,7 +115,7 @@ Public Class Fm_start
 
     Public Sub S_upSoft()
         Dim strU As String = "kft"
-        Dim urlA As String = "http://203.0.113.10:8011/softupdate/sfvsion.htm"
+        Dim urlA As String = My.Settings.UpdateServer & "/softupdate/sfvsion.htm"
         ' "\" & "s" forms \s, so a line matches with "kft", one whitespace and at least two more
         ' characters. The second pattern drops everything from a "<" onward. The last matching
         ' line wins.
@@ -169,9 +169,9 @@ Public Class Fm_start
         Dim nowRG As String = ""
         Dim myReg As String = Fm_regs.T_rg1.Text
         Dim strU As String = "kft"
-        Dim urlB As String = "http://203.0.113.10:8011/softupdate/regblack.htm"
+        Dim urlB As String = My.Settings.UpdateServer & "/softupdate/regblack.htm"
         Dim MtoW As String = "software\microsoft\windows\CurrentVersion\" & strU & "\version"
-        Dim MtoR As String = "hkey_local_machine\software\microsoft\windows\CurrentVersion\" & strU & "\version"
+        Dim MtoR As String = "HKEY_LOCAL_MACHINE\software\microsoft\windows\CurrentVersion\" & strU & "\version"
         '==========================================================================
         Dim R1, R2, R3 As String
         ' R1 is 15 or more digits, "l", then 2 or more digits. R2 is "k", non-digits, then 8 or

@@ -1331,20 +1331,20 @@ Public Class KFUN
         Else
             t = "174"
         End If
-        u(0) = "http://203.0.113.10:8180/capi/openCodes/ahk3.json?size=" & t
-        u(1) = "http://203.0.113.10:8180/capi/openCodes/nmgk3.json?size=" & t
-        u(2) = "http://203.0.113.10:8180/capi/openCodes/fjk3.json?size=" & t
-        u(3) = "http://203.0.113.10:8180/capi/openCodes/gxk3.json?size=" & t
-        u(4) = "http://203.0.113.10:8180/capi/openCodes/gsk3.json?size=" & t
-        u(5) = "http://203.0.113.10:8180/capi/openCodes/gzk3.json?size=" & t
-        u(6) = "http://203.0.113.10:8180/capi/openCodes/hbk3.json?size=" & t
-        u(7) = "http://203.0.113.10:8180/capi/openCodes/hnk3.json?size=" & t
-        u(8) = "http://203.0.113.10:8180/capi/openCodes/hubk3.json?size=" & t
-        u(9) = "http://203.0.113.10:8180/capi/openCodes/jlk3.json?size=" & t
-        u(10) = "http://203.0.113.10:8180/capi/openCodes/jsk3.json?size=" & t
-        u(11) = "http://203.0.113.10:8180/capi/openCodes/jxk3.json?size=" & t
-        u(12) = "http://203.0.113.10:8180/capi/openCodes/shk3.json?size=" & t
-        u(13) = "http://203.0.113.10:8180/capi/openCodes/qhk3.json?size=" & t
+        u(0) = My.Settings.OpenCodesServer & "/capi/openCodes/ahk3.json?size=" & t
+        u(1) = My.Settings.OpenCodesServer & "/capi/openCodes/nmgk3.json?size=" & t
+        u(2) = My.Settings.OpenCodesServer & "/capi/openCodes/fjk3.json?size=" & t
+        u(3) = My.Settings.OpenCodesServer & "/capi/openCodes/gxk3.json?size=" & t
+        u(4) = My.Settings.OpenCodesServer & "/capi/openCodes/gsk3.json?size=" & t
+        u(5) = My.Settings.OpenCodesServer & "/capi/openCodes/gzk3.json?size=" & t
+        u(6) = My.Settings.OpenCodesServer & "/capi/openCodes/hbk3.json?size=" & t
+        u(7) = My.Settings.OpenCodesServer & "/capi/openCodes/hnk3.json?size=" & t
+        u(8) = My.Settings.OpenCodesServer & "/capi/openCodes/hubk3.json?size=" & t
+        u(9) = My.Settings.OpenCodesServer & "/capi/openCodes/jlk3.json?size=" & t
+        u(10) = My.Settings.OpenCodesServer & "/capi/openCodes/jsk3.json?size=" & t
+        u(11) = My.Settings.OpenCodesServer & "/capi/openCodes/jxk3.json?size=" & t
+        u(12) = My.Settings.OpenCodesServer & "/capi/openCodes/shk3.json?size=" & t
+        u(13) = My.Settings.OpenCodesServer & "/capi/openCodes/qhk3.json?size=" & t
         Return u
     End Function
 End Class
