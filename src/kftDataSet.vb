@@ -88,18 +88,17 @@ Namespace kftDataSetTableAdapters
     Public MustInherit Class kftTableAdapter
         Public ClearBeforeFill As Boolean = True
 
+        Private Shared ReadOnly MdbPath As String = IO.Path.Combine(Application.StartupPath, "kft.mdb")
+
         Private Function F_adapter(ByVal tb As DataTable) As SqliteDataAdapter
-            Dim cn As New SqliteConnection("Data Source=" & IO.Path.Combine(Application.StartupPath, "kft.mdb") & ";FailIfMissing=True")
-            Dim da As New SqliteDataAdapter("SELECT 期号, 开奖号 FROM " & tb.TableName & " ORDER BY 期号", cn)
-            Dim cb As New SqliteCommandBuilder(da)
-            da.InsertCommand = cb.GetInsertCommand()
-            da.UpdateCommand = cb.GetUpdateCommand()
-            da.DeleteCommand = cb.GetDeleteCommand()
-            Return da
+            Dim cn As New SqliteConnection("Data Source=" & MdbPath & ";FailIfMissing=True")
+            Return New SqliteDataAdapter("SELECT 期号, 开奖号 FROM " & tb.TableName & " ORDER BY 期号", cn)
         End Function
 
         Public Function Fill(ByVal tb As DataTable) As Integer
             If Me.ClearBeforeFill Then tb.Clear()
+            ' Fm_start tells of a missing kft.mdb itself; the tables then stay empty.
+            If Not IO.File.Exists(MdbPath) Then Return 0
             Using da As SqliteDataAdapter = F_adapter(tb)
                 Return da.Fill(tb)
             End Using
@@ -108,6 +107,7 @@ Namespace kftDataSetTableAdapters
         Public Function Update(ByVal rows() As DataRow) As Integer
             If rows.Length = 0 Then Return 0
             Using da As SqliteDataAdapter = F_adapter(rows(0).Table)
+                Dim cb As New SqliteCommandBuilder(da)
                 Return da.Update(rows)
             End Using
         End Function
