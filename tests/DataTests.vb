@@ -25,3 +25,24 @@ Public Class DataTests
         Assert.Empty(F_boxes(Sub() Forms.Fm_start.S_upSoft()))
     End Sub
 End Class
+
+Public Class StartTests
+    <Fact>
+    Public Sub StartFillsTheTablesAndShowsTheMainWindow()
+        S_freshDb()
+        Dim st As zenbevex.Fm_start = Forms.Fm_start
+        st.KftDataSet.kjs.Rows.Add("20261201001", "124")
+        st.S_Mdbupdate()
+        st.KftDataSet.kjs.Clear()
+        S_serve("softupdate/sfvsion.htm", "kft v8.41</p>")
+        st.Show()
+        Dim t As Date = Now.AddSeconds(20)
+        While st.Visible And Now < t
+            Application.DoEvents()
+        End While
+        Assert.False(st.Visible)
+        Assert.True(Forms.Fm_main.Visible)
+        Assert.Equal("大亨快三高级算号器 v8.41", Forms.Fm_main.Text)
+        Assert.Equal(1, st.KftDataSet.kjs.Rows.Count)
+    End Sub
+End Class
