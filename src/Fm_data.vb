@@ -8,7 +8,7 @@ Imports System.Drawing.Bitmap
 Partial Public Class Fm_data
     Inherits System.Windows.Forms.Form
 
-    Dim KFun As KFUN
+    Dim KFun As New KFUN
     Friend WithEvents Bar As System.Windows.Forms.ToolStripProgressBar
     Friend WithEvents Dgw_v As System.Windows.Forms.DataGridView
 
