@@ -109,6 +109,7 @@ Partial Public Class Fm_data
 
         ReDim vPY_ok(17)
         ReDim ZHCDXH(10)
+        ReDim PYCQ(10)
 
         Dim OldQh, OldKJH As String
 
