@@ -60,6 +60,7 @@ Partial Public Class Fm_data
     ''' Clears Dgw_v and gives it n + 1 empty text columns, 0 to n.
     ''' </summary>
     Private Sub S_addcolu_tj(ByVal n As Integer)
+        Dgw_v.RowCount = 0
         Dgw_v.ColumnCount = 0
         Dgw_v.ColumnCount = n + 1
         For i = 0 To n
