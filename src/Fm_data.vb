@@ -70,8 +70,7 @@ Partial Public Class Fm_data
 
                 tsoo = ""
                 For aa = 0 To 2
-                    ' A digit above 3 counts as big, so 4 to 6 are big and 1 to 3 small;
-                    ' S_zshi_nums uses above 4 instead.
+                    ' A digit above 3 counts as big, so 4 to 6 are big and 1 to 3 small.
                     If arRet(aa) > 3 Then tsoo = tsoo & "大" Else tsoo = tsoo & "小"
                 Next
                 ' Only the four exact position-by-position strings in the titles are marked and
@@ -172,7 +171,7 @@ Partial Public Class Fm_data
                 If aa Mod 2 = 1 Then zt_heji(0) += 1 '....奇偶数
                 ' A result of 1 from F_zh_int is counted as 质, and anything else is not counted.
                 If KFun.F_zh_int(aa) = 1 Then zt_heji(1) += 1 '....质合数
-                If aa > 4 Then zt_heji(2) += 1 '....大小数
+                If aa > 3 Then zt_heji(2) += 1 '....大小数
             Next
             ' Every matching pair between the two draws is counted. For example, 123 after 135
             ' gives 2, because 1 and 3 each match once.
