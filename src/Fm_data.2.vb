@@ -362,7 +362,7 @@ Partial Public Class Fm_data
         Dgw_v.Columns(2).DefaultCellStyle.BackColor = Color.LightBlue   ' 设置列的 背景颜色
 
         For j = 3 To Dgw_v.ColumnCount - 1
-            Dgw_v.Columns(j).HeaderText = j.ToString
+            Dgw_v.Columns(j).HeaderText = (j - 3).ToString
             Dgw_v.Columns(j).DefaultCellStyle.ForeColor = Color.DarkGray
         Next
 
