@@ -16,7 +16,7 @@ Partial Public Class Fm_data
         ' each call.
         Dim j, i As Integer
         Dim ZQS As Integer = 0
-        Dim Memky_hm() As String = {"百位号码", "出现次数", "目前概率", "理论概率", "偏差指数", "最大遗漏", "当前遗漏", "最大连出", "当前连出"}
+        Dim Memky_hm() As String = {"个位号码", "出现次数", "目前概率", "理论概率", "偏差指数", "最大遗漏", "当前遗漏", "最大连出", "当前连出"}
         Dim ky_hm() As Integer, ky_cfcs() As Integer, ky_zdyl() As Integer, ky_dqyl() As Integer, ky_dqlc() As Integer
         Dim dqky_ma() As String
         Dim llgl_value() As Double
