@@ -1,4 +1,5 @@
 Imports zenbevex.My.MyProject
+<Collection("forms")>
 Public Class AnalysisTests
     Private ReadOnly fd As zenbevex.Fm_data
 

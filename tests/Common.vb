@@ -42,3 +42,24 @@ Public Module Common
         Return seen
     End Function
 End Module
+
+''' <summary>
+''' The tests share one collection; at its end the open forms are disposed while the display is
+''' still there, which mono's finalizers otherwise do at exit and can fail at.
+''' </summary>
+<CollectionDefinition("forms")>
+Public Class FormsCollection
+    Implements ICollectionFixture(Of FormsCleanup)
+End Class
+
+Public Class FormsCleanup
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            f.Dispose()
+        Next
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
+    End Sub
+End Class

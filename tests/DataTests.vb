@@ -1,4 +1,5 @@
 Imports zenbevex.My.MyProject
+<Collection("forms")>
 Public Class DataTests
     <Fact>
     Public Sub UpdateAllSavesNewAndChangedDraws()
@@ -26,6 +27,7 @@ Public Class DataTests
     End Sub
 End Class
 
+<Collection("forms")>
 Public Class StartTests
     <Fact>
     Public Sub StartFillsTheTablesAndShowsTheMainWindow()

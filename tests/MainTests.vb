@@ -1,4 +1,5 @@
 Imports zenbevex.My.MyProject
+<Collection("forms")>
 Public Class MainTests
     Private ReadOnly main As zenbevex.Fm_main = Forms.Fm_main
 

@@ -1,4 +1,5 @@
 Imports zenbevex.My.MyProject
+<Collection("forms")>
 Public Class WindowsTests
     <Fact>
     Public Sub SetsSavesTheFolderAndTheLotteryTheMainWindowStartsOn()
