@@ -154,12 +154,11 @@ Namespace kftDataSetTableAdapters
     End Class
 
     ''' <summary>
-    ''' Saves the changed rows of every table through its adapter, in the order UpdateOrder names.
+    ''' Saves the changed rows of every table through its adapter: inserts, then updates, then deletes.
     ''' </summary>
     Public Class TableAdapterManager
         Public Enum UpdateOrderOption
             InsertUpdateDelete = 0
-            UpdateInsertDelete = 1
         End Enum
 
         Public BackupDataSetBeforeUpdate As Boolean
@@ -180,12 +179,10 @@ Namespace kftDataSetTableAdapters
 
         Public Function UpdateAll(ByVal ds As kftDataSet) As Integer
             Dim ta() As kftTableAdapter = {kahTableAdapter, kbjTableAdapter, kfjTableAdapter, kgxTableAdapter, kgsTableAdapter, kgzTableAdapter, khebTableAdapter, khnTableAdapter, khubTableAdapter, kjlTableAdapter, kjsTableAdapter, kjxTableAdapter, kshTableAdapter}
-            Dim states() As DataViewRowState = {DataViewRowState.Added, DataViewRowState.ModifiedCurrent, DataViewRowState.Deleted}
-            If Me.UpdateOrder = UpdateOrderOption.UpdateInsertDelete Then states = New DataViewRowState() {DataViewRowState.ModifiedCurrent, DataViewRowState.Added, DataViewRowState.Deleted}
             Dim n As Integer = 0
-            For Each st As DataViewRowState In states
+            For Each st As DataViewRowState In {DataViewRowState.Added, DataViewRowState.ModifiedCurrent, DataViewRowState.Deleted}
                 For i As Integer = 0 To ta.Length - 1
-                    If ta(i) IsNot Nothing Then n += ta(i).Update(ds.Tables(i).Select("", "", st))
+                    n += ta(i).Update(ds.Tables(i).Select("", "", st))
                 Next
             Next
             Return n
