@@ -347,7 +347,7 @@ Public Class Fm_award
                 For j = 0 To (Fm_main.DZU.Rows.Count - 1) ' 遍历行
                     strsz = Fm_main.DZU.Rows(j).Item(0) ' 相当于 Fm_main.DZU.Rows(j)[0]
                     If Fm_main.F_cal_shape(strsz) = 4 Then
-                        If F_Twohao(strsz) = strdz(0) Then ' 双号相同
+                        If strsz = strwz Then ' 号码相同
                             zzmount = zzmount + 1
                         End If
                     End If

@@ -68,7 +68,7 @@ Partial Public Class Fm_data
             jhzh(0) = Val(Mid(pinch, 1, 1)) : jhzh(1) = Val(Mid(pinch, 2, 1)) : jhzh(2) = Val(Mid(pinch, 3, 1))
             ' This adds every character of pinch, so a number longer than three characters changes
             ' the sum but not jhzh(0) to jhzh(2). Val turns a non-digit into 0.
-            For j = 1 To pinch.Length : jhzh(3) = jhzh(3) + Val(Mid(pinch, j, 1)) : Next  '计算和文行
+            For j = 1 To Len(pinch) : jhzh(3) = jhzh(3) + Val(Mid(pinch, j, 1)) : Next  '计算和文行
             pinc2 = ""
             ' Length - 2 stops at index 2, so the sum in jhzh(3) is not part of the feature
             ' string. Example: "358" gives "022".

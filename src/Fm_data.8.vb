@@ -317,7 +317,7 @@ Partial Public Class Fm_data
         Dgw_v.Rows.Add()
         Dgw_v.Rows.Add("数据:", "统计期数", s1)
         Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(3).Style.ForeColor = Color.Red
-        Dgw_v.Rows.Add("当前:", "平均注数", Int(sum / s1))
+        Dgw_v.Rows.Add("当前:", "平均注数", Int(sum / Math.Max(s1, 1)))
         Dgw_v.Rows.Add("", "最多注数", max, "正确期数:" & (s1 - k).ToString.PadLeft(3))
         Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(3).Style.ForeColor = Color.Red
         ' This keeps the win-rate division below from dividing by zero.

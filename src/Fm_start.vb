@@ -25,8 +25,8 @@ Public Class Fm_start
             Me.TimerA.Stop()
             MsgBox("程序的相关文件已损坏或不存在!" + vbCrLf + _
                    "请重新安装程序后再试,或与作者联系!", MsgBoxStyle.Critical, "抱歉...")
-            ' Application.Exit does not leave this method, so the lines below still run.
             Application.Exit()
+            Exit Sub
         End If
         Fm_main.Text = Me.SoftName + Space(1) + "v" + Me.SoftVersion
 
@@ -149,6 +149,8 @@ Public Class Fm_start
             readerA.Close()
             responseA.Close()
         Catch eA As Exception
+        Finally
+            If responseA IsNot Nothing Then responseA.Close()
         End Try
         ' IndexOf is zero-based and Mid is one-based, so +2 starts just after the first "v". For
         ' example, "kft v8.50" gives IndexOf 4 and Mid from 6, which is "8.50". With no "v", the
@@ -156,7 +158,7 @@ Public Class Fm_start
         Sversion = Mid(Sversion, Sversion.IndexOf("v") + 2, Sversion.Length)
         If Sversion <> Nothing Then
             ' Versions compare as numbers, so "8.5" counts as newer than "8.41".
-            Dim Fvs As Single = CSng(Sversion) - CSng(SoftVersion)
+            Dim Fvs As Single = Val(Sversion) - Val(SoftVersion)
             If Fvs > 0.0 Then
                 MsgBox("大亨提醒:" & vbCrLf & vbCrLf & "    新版[v" & Sversion & "]已发布,请及时更新!" _
                 & vbCrLf & vbCrLf & "    > 注册用户请从注册邮箱收取邮件;" _

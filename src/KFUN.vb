@@ -424,7 +424,7 @@ Public Class KFUN
         For i = 1 To str.Length Step st
             For j = 1 To str.Length Step st
                 If i <> j Then
-                    m = Math.Abs(Val(Mid(str, i, 2)) - Val(Mid(str, j, 2)))
+                    m = Math.Abs(Val(Mid(str, i, k)) - Val(Mid(str, j, k)))
                     tty(m) = 1 'm 为相克值
                 End If
             Next
@@ -639,7 +639,7 @@ Public Class KFUN
             k = 1
         ElseIf kd = 2 Then
             stx = 1
-            k = 0
+            k = 1
         End If
         For i = 1 To str.Length Step stx
             tt = tt + 1

@@ -40,6 +40,14 @@ Public Class AnalysisTests
     End Sub
 
     <Fact>
+    Public Sub SumTailTrendHeadsEachColumnWithItsTail()
+        Dim v As List(Of String()) = F_view("S_zshi_hew")
+        ' 145 sums to 10, tail 0, the first tail column.
+        Assert.Equal("0", fd.Dgw_v.Columns(3).HeaderText)
+        Assert.Equal("●", v(11)(3))
+    End Sub
+
+    <Fact>
     Public Sub ShapeStatisticCountsGapsAndStreaks()
         Dim v As List(Of String()) = F_view("S_TJ_makind")
         ' 三同 came at the 3rd and 11th draws: 2 times, longest gap 7, current gap 1.

@@ -53,10 +53,10 @@ Public Class MainTests
         Assert.Equal(4, main.Dgw_zu.RowCount)
     End Sub
 
-    Private Function F_award(ByVal kind As String) As String()
+    Private Function F_award(ByVal kind As String, Optional ByVal qnum As String = "20261201001") As String()
         Dim aw As New zenbevex.Fm_award
         aw.Show()
-        aw.Cmb_award_qnum.Text = "20261201001"
+        aw.Cmb_award_qnum.Text = qnum
         aw.Cmb_k.Text = kind
         Dim boxes As List(Of String) = F_boxes(Sub() aw.s_sql_award())
         Dim r() As String = {aw.Label10.Text, aw.Label11.Text, aw.Label12.Text, aw.Label13.Text, aw.Label14.Text, aw.Label15.Text, String.Join(",", boxes)}
@@ -69,6 +69,7 @@ Public Class MainTests
         S_freshDb()
         Forms.Fm_start.KftDataSet.kah.Clear()
         Forms.Fm_start.KftDataSet.kah.Rows.Add("20261201001", "356")
+        Forms.Fm_start.KftDataSet.kah.Rows.Add("20261201002", "225")
         main.Cmb_lot.Text = "内蒙快3"
         main.Cmb_lot.Text = "安徽快3"
         ' 和值 14 pays 16: 356 and 266 win.
@@ -77,6 +78,9 @@ Public Class MainTests
         ' 二不同号: only 135 shares exactly two numbers (3, 5) with 356.
         S_bets("135", "356", "112")
         Assert.Equal({"35 56 36", "1", "8", "8", "6", "2", ""}, F_award("G.二不同号投注二不同号"))
+        ' 二同号单选 pays only the bet equal to the draw, not 223 with the same pair.
+        S_bets("225", "223")
+        Assert.Equal({"22", "1", "80", "80", "4", "76", ""}, F_award("E.二同号单选", "20261201002"))
         S_bets()
         Assert.Equal({"", "", "", "", "", "", "谨慎操作..."}, F_award("A.和值"))
     End Sub
