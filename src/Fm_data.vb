@@ -1,7 +1,4 @@
-Imports zenbevex.modu_public
 Imports System.Drawing.Color
-Imports zenbevex.modu_Verify
-Imports kCls_mssql.Ckc_sql
 Imports System.Data.OleDb
 Imports System.Drawing
 Imports System.Drawing.Bitmap
@@ -224,7 +221,7 @@ Partial Public Class Fm_data
         S_addcolu_comm(15)
         Dim rowcount As Integer
         Dim Exe_rows As Integer
-        Dim cc, c, aa, bb As Integer
+        Dim cc, aa, bb As Integer
         Dgw_v.Columns(3).DividerWidth = 1
         Dgw_v.Columns(5).DividerWidth = 1
         Dgw_v.Columns(7).DividerWidth = 1
@@ -313,7 +310,7 @@ Partial Public Class Fm_data
         S_addcolu_comm(15)
         Dim rowcount As Integer
         Dim Exe_rows As Integer
-        Dim cc, c, aa, bb As Integer
+        Dim cc, aa, bb As Integer
         Dgw_v.Columns(3).DividerWidth = 1
         Dgw_v.Columns(5).DividerWidth = 1
         Dgw_v.Columns(7).DividerWidth = 1
