@@ -34,7 +34,7 @@ Partial Public Class Fm_data
             ' Rows with an empty draw cell are skipped and do not count toward ZQS.
             If Dgw_c.Rows(i).Cells(1).Value.ToString <> vbNullString Then
                 ZQS += 1
-                tempS = CStr(Dgw_c.Rows(i).Cells(1).Value)
+                tempS = Dgw_c.Rows(i).Cells(1).Value
                 ' Declared with bounds inside the loop, so a new array marks only the values hit
                 ' in this draw.
                 Dim tempky_hm(6) As Integer
@@ -133,8 +133,8 @@ Partial Public Class Fm_data
         For i = 0 To Dgw_c.RowCount - 1
             If Dgw_c.Rows(i).Cells(1).Value.ToString <> vbNullString Then
                 ZQS += 1
-                Dim tempS As String = CStr(Dgw_c.Rows(i).Cells(1).Value)
-                Dim tempfm_name As Integer = zenbevex.Fm_main.F_cal_shape(tempS)
+                Dim tempS As String = Dgw_c.Rows(i).Cells(1).Value
+                Dim tempfm_name As Integer = Fm_main.F_cal_shape(tempS)
                 Dim tempky_hm(3) As Integer
                 ' A code of 0 or above 4 falls outside the arrays and throws.
                 ky_hm(tempfm_name - 1) += 1
@@ -210,7 +210,7 @@ Partial Public Class Fm_data
             If Dgw_c.Rows(i).Cells(1).Value.ToString <> vbNullString Then
                 ZQS += 1
                 Dim kd_value As Int32
-                Dim tempS As String = CStr(Dgw_c.Rows(i).Cells(1).Value)
+                Dim tempS As String = Dgw_c.Rows(i).Cells(1).Value
                 Dim tempkuadu As String = ""
                 kd_value = KFun.F_Kuadu(tempS, 2)
                 Dim tempky_hm(5) As Integer
@@ -298,7 +298,7 @@ Partial Public Class Fm_data
         For i = 0 To Dgw_c.RowCount - 1
             If Dgw_c.Rows(i).Cells(1).Value.ToString <> vbNullString Then
                 ZQS += 1
-                Dim tempS As String = CStr(Dgw_c.Rows(i).Cells(1).Value)
+                Dim tempS As String = Dgw_c.Rows(i).Cells(1).Value
                 Dim tempfm_name As String = ""
                 Dim vca As Int32 = 0
                 If s = 1 Then
@@ -409,7 +409,7 @@ Partial Public Class Fm_data
         For i = 0 To Dgw_c.RowCount - 1
             If Dgw_c.Rows(i).Cells(1).Value.ToString <> vbNullString Then
                 ZQS += 1
-                Dim tempS As String = CStr(Dgw_c.Rows(i).Cells(1).Value)
+                Dim tempS As String = Dgw_c.Rows(i).Cells(1).Value
                 Dim tempfm_name As String = ""
                 Dim vca As Int32 = 0
                 If s = 1 Then
@@ -536,7 +536,7 @@ Partial Public Class Fm_data
         For i = 0 To Dgw_c.RowCount - 1
             If Dgw_c.Rows(i).Cells(1).Value.ToString <> vbNullString Then
                 ZQS += 1
-                Dim tempS As String = CStr(Dgw_c.Rows(i).Cells(1).Value)
+                Dim tempS As String = Dgw_c.Rows(i).Cells(1).Value
                 Dim tempfm_name As String = ""
                 Dim vca As Int32 = 0
                 Dim tempky_hm() As Int32

@@ -37,7 +37,7 @@ Partial Public Class Fm_data
             ' are skipped and do not count toward c_hm.
             If Dgw_c.Rows(i).Cells(1).Value.ToString <> Nothing Then
                 c_hm = c_hm + 1 '基本号码个数
-                Dim reshm As String = CType(Dgw_c.Rows(i).Cells(1).Value, String)
+                Dim reshm As String = Dgw_c.Rows(i).Cells(1).Value
                 Dim rehm As String = ""
 
                 Dim Hew As Integer = 0
@@ -182,7 +182,7 @@ Partial Public Class Fm_data
         For i = 0 To Dgw_c.RowCount - 1
             If Dgw_c.Rows(i).Cells(1).Value.ToString <> Nothing Then
                 c_hm = c_hm + 1 '基本号码个数
-                Dim reshm As String = CType(Dgw_c.Rows(i).Cells(1).Value, String)
+                Dim reshm As String = Dgw_c.Rows(i).Cells(1).Value
                 Dim rehm As String = ""
                 For ii = 1 To reshm.Length
                     Dim xtdx As Integer = Val(Mid(reshm, ii, 1))
@@ -316,7 +316,7 @@ Partial Public Class Fm_data
         For i = 0 To Dgw_c.RowCount - 1
             If Dgw_c.Rows(i).Cells(1).Value.ToString <> Nothing Then
                 c_hm = c_hm + 1 '基本号码个数
-                Dim reshm As String = CType(Dgw_c.Rows(i).Cells(1).Value, String)
+                Dim reshm As String = Dgw_c.Rows(i).Cells(1).Value
                 Dim rehm As String = ""
                 For ii = 1 To reshm.Length
                     ' The lookup needs each digit turned into "1" or "0"; any other text from this
@@ -444,7 +444,7 @@ Partial Public Class Fm_data
         For i = 0 To Dgw_c.RowCount - 1
             If Dgw_c.Rows(i).Cells(1).Value.ToString <> Nothing Then
                 c_hm = c_hm + 1 '基本号码个数
-                Dim reshm As String = CType(Dgw_c.Rows(i).Cells(1).Value, String)
+                Dim reshm As String = Dgw_c.Rows(i).Cells(1).Value
                 Dim rehm As String = ""
                 For ii = 1 To reshm.Length
                     ' Mod 2 gives "1" for odd and "0" for even, e.g. "245" becomes "001", shown as
@@ -583,7 +583,7 @@ Partial Public Class Fm_data
         For i = 0 To Dgw_c.RowCount - 1
             If Dgw_c.Rows(i).Cells(1).Value.ToString <> Nothing Then
                 c_hm = c_hm + 1 '基本号码个数
-                Dim reshm As String = CType(Dgw_c.Rows(i).Cells(1).Value, String)
+                Dim reshm As String = Dgw_c.Rows(i).Cells(1).Value
                 Dim rehm As String = ""
                 For ii = 1 To reshm.Length
                     ' Remainder of each die by 3, e.g. "256" becomes "220".

@@ -107,7 +107,7 @@ Partial Public Class Fm_data
 
         '=============================
         Dgw_v.Rows.Add("开奖期", "点击模拟")         '= === =添加 出现次数 统计行
-        Dgw_v.Rows.Add("", "[" & CStr(dymu) & "]期出号次数→")
+        Dgw_v.Rows.Add("", "[" & dymu & "]期出号次数→")
 
         Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(1).Style.Alignment = DataGridViewContentAlignment.BottomRight ''= =========设置右下角
 
@@ -184,7 +184,7 @@ Partial Public Class Fm_data
             ' VB treats Nothing as an empty string here, so this is False for both. Such a row
             ' keeps qishu = 0 and is counted as span 0 in column 3.
             If pinch <> Nothing Then
-                qishu = CInt(KFun.F_Kuadu(pinch, 2))
+                qishu = KFun.F_Kuadu(pinch, 2)
             End If
 
             Dgw_v.Rows(i).Cells(2).Value = qishu      ' 将数值放在 第二行
