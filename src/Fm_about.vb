@@ -25,23 +25,19 @@ Public Class Fm_about
         Pbox_about.Select()
     End Sub
 
-    Private Sub Link_email_LinkClicked_1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles Link_email.LinkClicked
-        Dim useEmail As String = "mailto:contact@vendor.example"
-        System.Diagnostics.Process.Start(useEmail)
+    Private Sub Link_email_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles Link_email.LinkClicked
+        System.Diagnostics.Process.Start("mailto:contact@vendor.example")
     End Sub
 
     Private Sub Link_web_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles Link_web.LinkClicked
-        Dim useEmail As String = "http://www.vendor.example"
-        System.Diagnostics.Process.Start(useEmail)
+        System.Diagnostics.Process.Start("http://www.vendor.example")
     End Sub
 
     Private Sub Link_taobao_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles Link_taobao.LinkClicked
-        Dim useEmail As String = "http://shop.vendor.example/"
-        System.Diagnostics.Process.Start(useEmail)
+        System.Diagnostics.Process.Start("http://shop.vendor.example/")
     End Sub
 
     Private Sub Link_paipai_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
-        Dim useEmail As String = "http://paipai.vendor.example/10000000"
-        System.Diagnostics.Process.Start(useEmail)
+        System.Diagnostics.Process.Start("http://paipai.vendor.example/10000000")
     End Sub
 End Class

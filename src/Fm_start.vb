@@ -10,7 +10,7 @@ Public Class Fm_start
     Public SoftVersion As String = "8.41"
     Public tmsA As Integer = 0
     '================================================================================
-    Dim path2 As String = Application.StartupPath & "\kft.mdb"
+    Dim mdbPath As String = Application.StartupPath & "\kft.mdb"
     Private Sub start_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.SetStyle(ControlStyles.DoubleBuffer, True)
         Me.SetStyle(ControlStyles.UserPaint, True)
@@ -21,7 +21,7 @@ Public Class Fm_start
         ' inside its Try leaves Sversion empty, and no notice is shown.
         S_upSoft()
         '==============================================================================
-        If Not My.Computer.FileSystem.FileExists(path2) Then
+        If Not My.Computer.FileSystem.FileExists(mdbPath) Then
             Me.TimerA.Stop()
             MsgBox("程序的相关文件已损坏或不存在!" + vbCrLf + _
                    "请重新安装程序后再试,或与作者联系!", MsgBoxStyle.Critical, "抱歉...")
