@@ -1,5 +1,4 @@
 Partial Public Class Fm_data
-    Inherits System.Windows.Forms.Form
 
     Dim KJHSDAKW As Integer
     Dim KREGQ As String

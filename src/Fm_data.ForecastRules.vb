@@ -1,5 +1,4 @@
 Partial Public Class Fm_data
-    Inherits Form
 
     '精华数
     Public Function F_JH_allkill(ByVal strp As String) '返回是数字

@@ -1,7 +1,6 @@
 Option Strict Off
 Option Explicit On
 Partial Public Class Fm_data
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Source grid. Column 1 of each row holds one draw as a digit string. Rows are read from index

@@ -1,6 +1,5 @@
 Imports System.Data.OleDb
 Partial Public Class Fm_data
-    Inherits System.Windows.Forms.Form
 
     Dim ZiTzu As DataTable
 

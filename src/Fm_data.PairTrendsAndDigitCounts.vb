@@ -1,5 +1,4 @@
 Partial Public Class Fm_data
-    Inherits System.Windows.Forms.Form
 
     '*******************************************
     Private Sub S_zshi_dwca()

@@ -1,5 +1,4 @@
 Partial Public Class Fm_data
-    Inherits System.Windows.Forms.Form
 
     Friend WithEvents Cmb_d_q As System.Windows.Forms.ComboBox
 

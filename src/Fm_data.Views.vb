@@ -1,5 +1,4 @@
 Partial Public Class Fm_data
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Fills Dgw_c with the draws of the lottery chosen in the main window, oldest first.

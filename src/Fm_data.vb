@@ -3,7 +3,6 @@ Imports System.Data.OleDb
 Imports System.Drawing
 Imports System.Drawing.Bitmap
 Partial Public Class Fm_data
-    Inherits System.Windows.Forms.Form
 
     Dim KFun As New KFUN
     Friend WithEvents Bar As System.Windows.Forms.ToolStripProgressBar
